@@ -24,7 +24,7 @@ Partial Public Class ChaoEd
             ComboBox1.Items(i) = chao(i).Name
         Next
         ' Replacing items does not change SelectedIndex, so the handler is called directly to
-        ' refresh the name box.
+        ' refresh the name box and the scroll bar.
         ComboBox1_SelectedIndexChanged(ReadButton, e)
     End Sub
 
@@ -37,6 +37,11 @@ Partial Public Class ChaoEd
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         Dim n As Integer = ComboBox1.SelectedIndex
         ChaoName.Text = chao(n).Name
+        HScrollBar1.Value = chao(n).Value
+    End Sub
+
+    Private Sub HScrollBar1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HScrollBar1.ValueChanged
+        chao(ComboBox1.SelectedIndex).Value = HScrollBar1.Value
     End Sub
 End Class
 
@@ -46,6 +51,7 @@ Public Class ChaoData
 
     Public index As Integer
     Public Name As String
+    Public Value As UShort
 
     Public Shared Grades() As Char = {"E"c, "D"c, "C"c, "B"c, "A"c, "S"c}
 
@@ -72,14 +78,13 @@ Public Class ChaoData
         Next
 
         Name = System.Text.Encoding.GetEncoding(1252).GetString(b)
-        ChaoEd.HScrollBar1.Value = BitConverter.ToUInt16(ReadBytes(&H3C888B0UI, 2), 0)
+        Value = BitConverter.ToUInt16(ReadBytes(addr + &H26UI, 2), 0)
     End Sub
 
     Public Sub Write()
         Dim addr As UInteger = startaddr
         addr += datasize * index
-        ' The value is stored as 16 bits at offset &H26 of this entry's block. The scroll bar's
-        ' maximum is 9999, so CUShort cannot overflow.
-        WriteValue(addr + &H26UI, CUShort(ChaoEd.HScrollBar1.Value))
+        ' The value is stored as 16 bits at offset &H26 of this entry's block.
+        WriteValue(addr + &H26UI, Value)
     End Sub
 End Class

@@ -55,14 +55,14 @@ Public Class PositionForm
                 If x.Contains("=") And x.Split(",").Length >= 3 Then
                     splln = x.Split("=")
                     ComboBox1.Items.Add(splln(0))
-                    ' str2sng converts each part with CType, so a non-numeric coordinate throws
-                    ' while the file is loading.
+                    ' str2sng converts each part with Single.Parse, so a non-numeric coordinate
+                    ' throws while the file is loading.
                     Positions.Add(Array.ConvertAll(splln(1).Split(","), New Converter(Of String, Single)(AddressOf str2sng)))
                 End If
             Next
             ' Setting SelectedIndex to 0 already raises SelectedIndexChanged, which teleports.
             ' Teleport is then called once more and the timer repeats it.
-            If FixStart.Checked Then
+            If FixStart.Checked And ComboBox1.Items.Count > 0 Then
                 ComboBox1.SelectedIndex = 0
                 Teleport()
                 ' The timer runs at 10 ms. Ticks 1 to 9 each teleport again, and tick 10 resets
@@ -73,29 +73,31 @@ Public Class PositionForm
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' Nothing is added unless all three boxes are numbers, so the list and Positions stay in step.
+        If Not (isFloat(TextBox1.Text) And isFloat(TextBox2.Text) And isFloat(TextBox3.Text)) Then Exit Sub
         ComboBox1.Items.Add(InputBox("Title?", , "New Position"))
         Dim i As Integer
         Dim Line As Single()
-        ' CSng throws if any box is not numeric, which happens after the name has already been
-        ' added to the list.
+        ' Written the same in every culture, so the commas only separate the values.
+        Dim Invariant As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
         Line = {CSng(TextBox1.Text), CSng(TextBox2.Text), CSng(TextBox3.Text)}
         Positions.Add(Line)
         If My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.CurrentDirectory & "\positions") = False Then
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.CurrentDirectory & "\positions")
         End If
         My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.CurrentDirectory & "\positions\" & Form1.currentLevel(0) & "," & _
-                                                Form1.currentLevel(1) & ".txt", ComboBox1.Items(0) & "=" & Positions.Item(0)(0) & _
-                                                "," & Positions.Item(0)(1) & "," & Positions.Item(0)(2) & vbCrLf, False)
+                                                Form1.currentLevel(1) & ".txt", ComboBox1.Items(0) & "=" & Positions.Item(0)(0).ToString(Invariant) & _
+                                                "," & Positions.Item(0)(1).ToString(Invariant) & "," & Positions.Item(0)(2).ToString(Invariant) & vbCrLf, False)
         If Positions.Count = 1 Then Exit Sub
         For i = 1 To Positions.Count - 1
             If i < Positions.Count - 1 Then
                 My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.CurrentDirectory & "\positions\" & Form1.currentLevel(0) & "," & _
-                                                Form1.currentLevel(1) & ".txt", ComboBox1.Items(i) & "=" & Positions.Item(i)(0) & _
-                                                "," & Positions.Item(i)(1) & "," & Positions.Item(i)(2) & vbCrLf, True)
+                                                Form1.currentLevel(1) & ".txt", ComboBox1.Items(i) & "=" & Positions.Item(i)(0).ToString(Invariant) & _
+                                                "," & Positions.Item(i)(1).ToString(Invariant) & "," & Positions.Item(i)(2).ToString(Invariant) & vbCrLf, True)
             Else
                 My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.CurrentDirectory & "\positions\" & Form1.currentLevel(0) & "," & _
-                                                Form1.currentLevel(1) & ".txt", ComboBox1.Items(i) & "=" & Positions.Item(i)(0) & _
-                                                "," & Positions.Item(i)(1) & "," & Positions.Item(i)(2), True)
+                                                Form1.currentLevel(1) & ".txt", ComboBox1.Items(i) & "=" & Positions.Item(i)(0).ToString(Invariant) & _
+                                                "," & Positions.Item(i)(1).ToString(Invariant) & "," & Positions.Item(i)(2).ToString(Invariant), True)
             End If
         Next
     End Sub
@@ -127,10 +129,11 @@ Public Class PositionForm
 
 
     ''' <summary>
-    ''' Used as the Converter in LoadLevel. CType parses the text using the current culture.
+    ''' Used as the Converter in LoadLevel. It parses the text as Button1_Click writes it, with
+    ''' the invariant culture.
     ''' </summary>
     Function str2sng(ByVal a As String) As Single
-        Return CType(a, Single)
+        Return Single.Parse(a, Globalization.CultureInfo.InvariantCulture)
     End Function
 
     ''' <summary>

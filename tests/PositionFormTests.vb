@@ -26,7 +26,7 @@ Public Class PositionFormTests
     End Sub
 
     <Fact>
-    Sub AddAppendsNameAndPositionToFileAndList()
+    Sub AddAppendsNameAndPositionToFileAndListInAnyCulture()
         Dim folder As String = UsePositions()
         Using game As New StandIn("us")
             game.Send("level 4 0")
@@ -47,9 +47,14 @@ Public Class PositionFormTests
                                 End If
                             Next
                         End Sub
-                    form.TextBox1.Text = "1.5"
+                    form.TextBox1.Text = "x"
                     form.TextBox2.Text = "2"
                     form.TextBox3.Text = "3"
+                    form.Button1.PerformClick()
+                    Assert.Empty(form.ComboBox1.Items)
+                    ' A comma culture writes and reads the file as any other.
+                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                    form.TextBox1.Text = "1,5"
                     form.Button1.PerformClick()
                     Assert.Equal("Ledge=1.5,2,3" & vbCrLf, File.ReadAllText(Path.Combine(folder, "4,0.txt")))
                     form.TextBox1.Text = "4"
@@ -57,13 +62,16 @@ Public Class PositionFormTests
                     answer.Dispose()
                     Assert.Equal("Ledge=1.5,2,3" & vbCrLf & "Top=4,2,3", File.ReadAllText(Path.Combine(folder, "4,0.txt")))
                     Assert.Equal({"Ledge", "Top"}, form.ComboBox1.Items.Cast(Of String)())
+                    form.FixStart.Checked = True
+                    form.LoadLevel()
+                    Assert.Contains("p1 1.5 2 3", game.Dump())
                 End Sub)
         End Using
     End Sub
 
     <Fact>
     Sub ChoosingEntryOrChangingLevelTeleports()
-        UsePositions("4,0", "Start=1,2,3" & vbCrLf & "Boss=4,5,6", "4,1", "Far=7,8,9" & vbCrLf & "Near=1,1,1")
+        UsePositions("4,0", "Start=1,2,3" & vbCrLf & "Boss=4,5,6", "4,1", "Far=7,8,9" & vbCrLf & "Near=1,1,1", "4,2", "")
         Using game As New StandIn("us")
             game.Send("level 4 0")
             Run(Sub()
@@ -78,6 +86,9 @@ Public Class PositionFormTests
                     game.Send("level 4 1")
                     Assert.True(WaitFor(Function() form.TextBox1.Text = "7"))
                     Assert.Contains("p1 7 8 9", game.Dump())
+                    Assert.True(WaitFor(Function() Not form.Timer1.Enabled))
+                    game.Send("level 4 2")
+                    Assert.True(WaitFor(Function() form.ComboBox1.Items.Count = 0))
                 End Sub)
         End Using
     End Sub

@@ -48,7 +48,7 @@ End Class
 
 ''' <summary>
 ''' Runs every test's steps on one thread, as Mono's Windows Forms timers tick on one thread only,
-''' and there drops the trainer's default form instances after each test.
+''' and there drops the trainer's default form instances and the culture after each test.
 ''' </summary>
 Module Ui
     ReadOnly Property Forms As Global.Trainer1.My.MyProject.MyForms
@@ -86,6 +86,7 @@ Module Ui
                          Forms.CharSwitch = Nothing
                          Forms.PositionForm = Nothing
                          Forms.ChaoEd = Nothing
+                         Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
                          done.Set()
                      End Sub)
             done.Wait()

@@ -77,11 +77,9 @@ Public Class PositionForm
         If Not (isFloat(TextBox1.Text) And isFloat(TextBox2.Text) And isFloat(TextBox3.Text)) Then Exit Sub
         ComboBox1.Items.Add(InputBox("Title?", , "New Position"))
         Dim i As Integer
-        Dim Line As Single()
         ' Written the same in every culture, so the commas only separate the values.
         Dim Invariant As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
-        Line = {CSng(TextBox1.Text), CSng(TextBox2.Text), CSng(TextBox3.Text)}
-        Positions.Add(Line)
+        Positions.Add({CSng(TextBox1.Text), CSng(TextBox2.Text), CSng(TextBox3.Text)})
         If My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.CurrentDirectory & "\positions") = False Then
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.CurrentDirectory & "\positions")
         End If
